@@ -51,7 +51,7 @@ Public Class frm_Cricket_Tests
     Public Sub Always_OnTop_Sets_And_Clears_TopMost()
         Using Form As New frm_Cricket
             Form.Show()
-            Dim On_Top As CheckBox = CType(Form.Controls.Find("cb_On_Top", True)(0), CheckBox)
+            Dim On_Top As CheckBox = CType(Pick(Form, "cb_On_Top", -1), CheckBox)
             On_Top.Checked = True
             Assert.True(Form.TopMost)
             On_Top.Checked = False
