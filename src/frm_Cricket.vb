@@ -145,7 +145,7 @@ Public Class frm_Cricket
         ' Nothing is worked out until all four lists have been chosen at least once. This avoids
         ' reading a SelectedItem that is still Nothing.
         If Day_Selected And Month_Selected And Year_Selected And Season_Selected Then
-            Season_Year = Current_Date.Year + (cmbo_Season.SelectedIndex - 2)
+            Season_Year = Current_Date.Year + (cmbo_Season.SelectedIndex - 1)
             Temp_Date = "#" & 1 & "/" & 9 & "/" & Season_Year & "#"
             Start_Of_School_Year = Temp_Date
             Populate_Age_Limits(Season_Year)

@@ -1,8 +1,8 @@
 ''' <summary>
 ''' Drives frm_Cricket as a user would: the form is shown so that its Load handler fills the lists,
 ''' and choosing an item fires the form's own handlers. The lists are built from today's year, so
-''' every value here is relative to it. Season index 1 is this year, which counts ages from the
-''' September of last year.
+''' every value here is relative to it. Season index 1 is this year, whose cut-offs fall on
+''' 1 September of this year less the group number.
 ''' </summary>
 Public Class frm_Cricket_Tests
 
@@ -26,14 +26,14 @@ Public Class frm_Cricket_Tests
 
     <Fact>
     Public Sub Shows_The_Age_Group_Once_All_Four_Lists_Are_Chosen()
-        ' Born 15 March sixteen years ago: on or after 1/9 seventeen years ago, before 1/9 sixteen years ago.
-        Assert.Equal("U16", Age_Group(15, 2, 16))
+        ' Born 15 March fifteen years ago: on or after 1/9 sixteen years ago, before 1/9 fifteen years ago.
+        Assert.Equal("U16", Age_Group(15, 2, 15))
     End Sub
 
     <Theory>
-    <InlineData(1, 8, 8, "U7")>
-    <InlineData(31, 7, 8, "U8")>
-    <InlineData(31, 7, 22, "Senior")>
+    <InlineData(1, 8, 7, "U7")>
+    <InlineData(31, 7, 7, "U8")>
+    <InlineData(31, 7, 21, "Senior")>
     Public Sub A_Cut_Off_Day_Falls_In_The_Younger_Group(ByVal Day As Integer, ByVal Month_Index As Integer, ByVal Years_Back As Integer, ByVal Expected As String)
         Assert.Equal(Expected, Age_Group(Day, Month_Index, Years_Back))
     End Sub
