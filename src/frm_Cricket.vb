@@ -55,7 +55,8 @@ Public Class frm_Cricket
 
     ''' <summary>
     ''' Builds the date as day/month/year, so it relies on the same day-first reading as the
-    ''' cut-offs. A day the month lacks, such as 31 April, makes the conversion to Date throw.
+    ''' cut-offs. A day the month lacks, such as 31 April, would make the conversion to Date throw,
+    ''' so Calculate_Age_Group does not call this for one.
     ''' </summary>
     Private Sub Calculate_Age_Entered()
         Dim Temp_Date As String
@@ -142,15 +143,17 @@ Public Class frm_Cricket
         Dim Season_Year As Integer
         Dim Temp_Date As String
 
-        ' Nothing is worked out until all four lists have been chosen at least once. This avoids
-        ' reading a SelectedItem that is still Nothing.
-        If Day_Selected And Month_Selected And Year_Selected And Season_Selected Then
+        ' Nothing is worked out until all four lists have been chosen at least once, and while the
+        ' day is one its month lacks. This avoids reading a SelectedItem that is still Nothing.
+        If Day_Selected And Month_Selected And Year_Selected And Season_Selected AndAlso cmbo_Day.SelectedItem <= Date.DaysInMonth(cmbo_Year.SelectedItem, cmbo_Month.SelectedIndex + 1) Then
             Season_Year = Current_Date.Year + (cmbo_Season.SelectedIndex - 1)
             Temp_Date = "#" & 1 & "/" & 9 & "/" & Season_Year & "#"
             Start_Of_School_Year = Temp_Date
             Populate_Age_Limits(Season_Year)
             Calculate_Age_Entered()
             Select_Age_Group()
+        Else
+            lbl_Age_Group.Text = ""
         End If
 
     End Sub

@@ -48,6 +48,20 @@ Public Class frm_Cricket_Tests
     End Sub
 
     <Fact>
+    Public Sub A_Day_Its_Month_Lacks_Clears_The_Age_Group()
+        Using Form As New frm_Cricket
+            Form.Show()
+            Pick(Form, "cmbo_Day", 30)
+            Pick(Form, "cmbo_Month", 2)
+            Pick(Form, "cmbo_Year", 15)
+            Pick(Form, "cmbo_Season", 1)
+            ' 31 March becomes 31 April.
+            Pick(Form, "cmbo_Month", 3)
+            Assert.Equal("", Pick(Form, "lbl_Age_Group", -1).Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Always_OnTop_Sets_And_Clears_TopMost()
         Using Form As New frm_Cricket
             Form.Show()
