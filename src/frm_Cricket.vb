@@ -59,10 +59,8 @@ Public Class frm_Cricket
     ''' so Calculate_Age_Group does not call this for one.
     ''' </summary>
     Private Sub Calculate_Age_Entered()
-        Dim Temp_Date As String
         ' The month list starts with January at index 0, hence the +1.
-        Temp_Date = "#" & cmbo_Day.SelectedItem & "/" & cmbo_Month.SelectedIndex + 1 & "/" & cmbo_Year.SelectedItem & "#"
-        Age_Entered = Temp_Date
+        Age_Entered = "#" & cmbo_Day.SelectedItem & "/" & cmbo_Month.SelectedIndex + 1 & "/" & cmbo_Year.SelectedItem & "#"
     End Sub
 
     ''' <summary>
@@ -139,16 +137,13 @@ Public Class frm_Cricket
     End Sub
 
     Private Sub Calculate_Age_Group()
-        Dim Current_Date As Date = Date.Now
         Dim Season_Year As Integer
-        Dim Temp_Date As String
 
         ' Nothing is worked out until all four lists have been chosen at least once, and while the
         ' day is one its month lacks. This avoids reading a SelectedItem that is still Nothing.
         If Day_Selected And Month_Selected And Year_Selected And Season_Selected AndAlso cmbo_Day.SelectedItem <= Date.DaysInMonth(cmbo_Year.SelectedItem, cmbo_Month.SelectedIndex + 1) Then
-            Season_Year = Current_Date.Year + (cmbo_Season.SelectedIndex - 1)
-            Temp_Date = "#" & 1 & "/" & 9 & "/" & Season_Year & "#"
-            Start_Of_School_Year = Temp_Date
+            Season_Year = Date.Now.Year + (cmbo_Season.SelectedIndex - 1)
+            Start_Of_School_Year = "#1/9/" & Season_Year & "#"
             Populate_Age_Limits(Season_Year)
             Calculate_Age_Entered()
             Select_Age_Group()
