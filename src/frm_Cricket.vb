@@ -152,7 +152,7 @@ Public Class frm_Cricket
         End If
 
     End Sub
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frm_Cricket_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Populate_Combos()
         Day_Selected = False
         Month_Selected = False
